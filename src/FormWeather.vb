@@ -985,6 +985,12 @@ Public Class FormWeather
     End Sub
 
     'マウス操作
+    Private Sub Form_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        If (e.Button And MouseButtons.Left) = Windows.Forms.MouseButtons.Left Then
+            '押した位置を記録
+            MousePoint = New Point(e.X, e.Y)
+        End If
+    End Sub
     Private Sub Form_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' e is relative to the control that got the press, and that control keeps receiving moves
         ' while the button is held. The offset from MousePoint is therefore the drag distance for
