@@ -40,8 +40,11 @@ Public Class FormIkedaMonitor
             Me.PictureBoxTO.WaitOnLoad = False
             ' LoadAsync returns before the picture arrives, so the box becomes visible as soon as
             ' the request starts. Only an exception thrown by the call itself hides it.
+            ' A box still loading is not asked again until its LoadCompleted clears the Tag: under
+            ' Mono a second LoadAsync would cancel the running load and throw.
             Try
-                Me.PictureBoxTO.LoadAsync("http://livecamera.example/camera/TO.jpg")
+                If Me.PictureBoxTO.Tag Is Nothing Then Me.PictureBoxTO.LoadAsync("http://livecamera.example/camera/TO.jpg")
+                Me.PictureBoxTO.Tag = "Loading"
                 Me.PictureBoxTO.Visible = True
             Catch ex As Exception
                 Me.PictureBoxTO.Visible = False
@@ -51,13 +54,18 @@ Public Class FormIkedaMonitor
             Me.PictureBoxLD.SizeMode = PictureBoxSizeMode.StretchImage
             Me.PictureBoxLD.WaitOnLoad = False
             Try
-                Me.PictureBoxLD.LoadAsync("http://livecamera.example/camera/LD.jpg")
+                If Me.PictureBoxLD.Tag Is Nothing Then Me.PictureBoxLD.LoadAsync("http://livecamera.example/camera/LD.jpg")
+                Me.PictureBoxLD.Tag = "Loading"
                 Me.PictureBoxLD.Visible = True
             Catch ex As Exception
                 Me.PictureBoxLD.Visible = False
             End Try
         End If
 
+    End Sub
+
+    Private Sub PictureBox_LoadCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles PictureBoxTO.LoadCompleted, PictureBoxLD.LoadCompleted
+        CType(sender, PictureBox).Tag = Nothing
     End Sub
 
     Private Sub IkedaMonitor_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
@@ -315,6 +323,13 @@ Public Class FormIkedaMonitor
         Else
             FormWeather.Show()
             Me.MouseStatus = 0
+        End If
+    End Sub
+    Private Sub Form_MouseDownSub(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' Records where the left button went down, in the picture box's own coordinates, for
+        ' Form_MouseMoveSub.
+        If (e.Button And System.Windows.Forms.MouseButtons.Left) = MouseButtons.Left Then
+            Me.MousePoint = New Point(e.X, e.Y)
         End If
     End Sub
     Private Sub Form_MouseMoveSub(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
