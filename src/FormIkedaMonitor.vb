@@ -552,7 +552,7 @@ Public Class FormIkedaMonitor
     ''' </summary>
     Private Sub TimerSet()
         Dim t As Integer
-        If Me.TimerSW > 0 Then Me.Timer1.Enabled = False '時間を変えるときに一旦停止
+        Me.Timer1.Enabled = False '時間を変えるときに一旦停止
         Me.MenuTime0.Checked = False
         Me.MenuTime1.Checked = False
         Me.MenuTime2.Checked = False
