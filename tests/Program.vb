@@ -9,6 +9,7 @@ Imports System.Threading
 ''' goes through the stand-in proxy, which serves the forecast that the tests write.
 ''' </summary>
 Friend Class Program
+    Implements IDisposable
     Public Const Forecast As String = "[today]
 -
 -
@@ -121,11 +122,17 @@ Friend Class Program
     End Sub
 
     ''' <summary>
-    ''' Raises a mouse event (MouseDown, MouseMove, MouseClick, MouseDoubleClick) of a control as
-    ''' the control itself does, on the UI thread.
+    ''' Quits, if the test has not, so that the next start gets the UI thread.
     ''' </summary>
-    Public Sub Mouse(ByVal control As Control, ByVal name As String, ByVal button As MouseButtons, ByVal x As Integer, ByVal y As Integer)
-        Dim raise = GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic)
-        Ui(Sub() raise.Invoke(control, New Object() {New MouseEventArgs(button, 1, x, y, 0)}))
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If Main IsNot Nothing AndAlso Not ended.WaitOne(0) Then Quit()
+    End Sub
+
+    ''' <summary>
+    ''' Raises a mouse event (MouseDown, MouseMove, MouseClick, MouseDoubleClick) of a control as
+    ''' the control itself does; called on the UI thread.
+    ''' </summary>
+    Public Shared Sub Mouse(ByVal control As Control, ByVal name As String, ByVal x As Integer, ByVal y As Integer, Optional ByVal button As MouseButtons = MouseButtons.Left)
+        GetType(Control).GetMethod("On" & name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, New Object() {New MouseEventArgs(button, 1, x, y, 0)})
     End Sub
 End Class
