@@ -81,6 +81,9 @@ Public Class FormIkedaMonitor
         My.Settings.WinOpacity = WinOpacity
 
         My.Settings.WeatherSW = WeatherStatus
+        ' The weather form is closed here so that its FormClosed writes its own settings: under Mono,
+        ' Application.Exit closes it without raising FormClosed.
+        If WeatherStatus = True Then FormWeather.Close()
 
         ' Saved so the next Load can put the window back here, after clamping it to the screen.
         My.Settings.WinLocateX = Me.Left

@@ -53,6 +53,7 @@ Public Class StartTests
                  p.Main.MenuTomei2.PerformClick()
                  p.Main.MenuSetTasktray.PerformClick()
                  p.Main.MenuWeather.PerformClick()
+                 FormWeather.Location = New Point(30, 300)
                  p.Main.Location = New Point(40, 50)
              End Sub)
         p.Quit()
@@ -63,6 +64,7 @@ Public Class StartTests
         Assert.Equal(2, My.Settings.WinOpacity)
         Assert.True(My.Settings.MouseMode)
         Assert.True(My.Settings.WeatherSW)
+        Assert.Equal(New Point(30, 300), New Point(My.Settings.WeatherWinX, My.Settings.WeatherWinY))
         Assert.Equal(40, My.Settings.WinLocateX)
         Assert.Equal(50, My.Settings.WinLocateY)
 
@@ -76,6 +78,7 @@ Public Class StartTests
                  Assert.Equal(0.6, p.Main.Opacity, 2)
                  Assert.True(p.Main.MenuSetTasktray.Checked)
                  Assert.True(FormWeather.Visible)
+                 Assert.Equal(New Point(30, 300), FormWeather.Location)
              End Sub)
         p.Quit()
     End Sub
