@@ -4,8 +4,8 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Starts the program as its users do, through My.MyApplication, on a UI thread of its own, and
-''' runs test code on that thread, where the default instances (FormWeather) live. Every start
+''' Starts the program as its users do, through My.MyApplication, on a UI thread, and runs test
+''' code on that thread, where the default instances (FormWeather) live. Every start
 ''' goes through the stand-in proxy, which serves the forecast that the tests write.
 ''' </summary>
 Friend Class Program
@@ -52,8 +52,8 @@ Friend Class Program
             Dim file = IO.Path.GetTempFileName()
             IO.File.WriteAllText(file, Forecast)
             Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & StandIn.Server.Start(0, file))
-            ' A picture still loading when a test's application ends never completes (its completion
-            ' goes to the ended UI thread) and keeps its connection to the proxy: more are allowed.
+            ' A picture still loading when a test's application ends never completes (its form is
+            ' gone) and keeps its connection to the proxy: more connections are allowed.
             Net.ServicePointManager.DefaultConnectionLimit = 1000
             proxyStarted = True
         End If
