@@ -233,8 +233,12 @@ Public Class CameraWindowTests
     <Fact>
     Public Sub AboutShowsTheAboutBox()
         Using p As New Program()
+            Dim returned = False
             Using Threading.ExecutionContext.SuppressFlow()
-                p.Main.BeginInvoke(Sub() p.Main.MenuAbout.PerformClick())
+                p.Main.BeginInvoke(Sub()
+                                       p.Main.MenuAbout.PerformClick()
+                                       returned = True
+                                   End Sub)
             End Using
             Dim box As Form = Nothing
             Dim deadline = Date.Now.AddSeconds(10)
@@ -244,6 +248,8 @@ Public Class CameraWindowTests
             Loop
             Assert.NotNull(box)
             box.Invoke(Sub() box.Close())
+            ' Quits only once MessageBox.Show has returned.
+            Assert.True(p.WaitFor(Function() returned), "the about box stayed")
         End Using
     End Sub
 End Class

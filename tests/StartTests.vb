@@ -56,6 +56,8 @@ Public Class StartTests
                      FormWeather.Location = New Point(30, 300)
                      p.Main.Location = New Point(40, 50)
                  End Sub)
+            ' The window manager's answer to the first showing may still move them back for a while.
+            Assert.True(p.WaitFor(Function() p.Main.Location = New Point(40, 50) AndAlso FormWeather.Location = New Point(30, 300)), "not moved")
             p.Quit()
         End Using
         Assert.Equal(2, My.Settings.CamSW)
@@ -66,8 +68,7 @@ Public Class StartTests
         Assert.True(My.Settings.MouseMode)
         Assert.True(My.Settings.WeatherSW)
         Assert.Equal(New Point(30, 300), New Point(My.Settings.WeatherWinX, My.Settings.WeatherWinY))
-        Assert.Equal(40, My.Settings.WinLocateX)
-        Assert.Equal(50, My.Settings.WinLocateY)
+        Assert.Equal(New Point(40, 50), New Point(My.Settings.WinLocateX, My.Settings.WinLocateY))
 
         Using p As New Program()
             p.Ui(Sub()

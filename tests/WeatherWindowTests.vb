@@ -136,7 +136,7 @@ Public Class WeatherWindowTests
                      w.MenuWeekEnd.PerformClick()
                      w.Location = New Point(70, 80)
                  End Sub)
-            Assert.True(p.WaitFor(Function() w.PictureBox72.Image IsNot Nothing AndAlso w.PictureBox72.Image.Width = 48), "no weekend icon")
+            Assert.True(p.WaitFor(Function() w.PictureBox72.Image IsNot Nothing AndAlso w.PictureBox72.Image.Width = 48 AndAlso w.Location = New Point(70, 80)), "no weekend icon")
             p.Ui(Sub() w.MenuClose.PerformClick())
             Assert.Equal({70, 80, 3}, {My.Settings.WeatherWinX, My.Settings.WeatherWinY, My.Settings.WeatherOpacity})
             Assert.True(My.Settings.WeatherTopMost)
