@@ -22,10 +22,10 @@ Public Class StartTests
                      Assert.True(p.Main.MenuSizeLarge.Checked)
                      Assert.True(p.Main.MenuTime0.Checked)
                      Assert.False(p.Main.Timer1.Enabled)
-                     Assert.Equal(New Point(Screen.PrimaryScreen.Bounds.Width - 320, 0), p.Main.Location)
                      Assert.True(FormWeather.Visible)
                      Assert.True(p.Main.MenuWeather.Checked)
                  End Sub)
+            Assert.True(p.WaitFor(Function() p.Main.Location = New Point(Screen.PrimaryScreen.Bounds.Width - 320, 0)), "not on the screen")
             Assert.True(p.WaitFor(Function() p.Main.PictureBoxLD.Image.Width = 320), "no landing picture")
         End Using
     End Sub
@@ -73,15 +73,14 @@ Public Class StartTests
         Using p As New Program()
             p.Ui(Sub()
                      Assert.Equal(New Size(120, 90), p.Main.Size)
-                     Assert.Equal(New Point(40, 50), p.Main.Location)
                      Assert.False(p.Main.MenuCameraTO.Checked)
                      Assert.True(p.Main.MenuTime5.Checked)
                      Assert.True(p.Main.TopMost)
                      Assert.Equal(0.6, p.Main.Opacity, 2)
                      Assert.True(p.Main.MenuSetTasktray.Checked)
                      Assert.True(FormWeather.Visible)
-                     Assert.Equal(New Point(30, 300), FormWeather.Location)
                  End Sub)
+            Assert.True(p.WaitFor(Function() p.Main.Location = New Point(40, 50) AndAlso FormWeather.Location = New Point(30, 300)), "not at their places")
         End Using
     End Sub
 End Class

@@ -142,8 +142,8 @@ Public Class WeatherWindowTests
             Assert.True(My.Settings.WeatherTopMost)
             Assert.True(My.Settings.WeatherWeekEnd)
             w = Open(p)
+            Assert.True(p.WaitFor(Function() w.Location = New Point(70, 80)), "not at its place")
             p.Ui(Sub()
-                     Assert.Equal(New Point(70, 80), w.Location)
                      Assert.True(w.TopMost)
                      Assert.True(w.MenuAllwaysFront.Checked)
                      Assert.Equal(0.4, w.Opacity, 2)
@@ -156,8 +156,8 @@ Public Class WeatherWindowTests
             My.Settings.WeatherWinY = -50
             My.Settings.WeatherOpacity = 9
             w = Open(p)
+            Assert.True(p.WaitFor(Function() w.Location = New Point(Screen.PrimaryScreen.Bounds.Width - 538, 0)), "not on the screen")
             p.Ui(Sub()
-                     Assert.Equal(New Point(Screen.PrimaryScreen.Bounds.Width - 538, 0), w.Location)
                      Assert.Equal(1.0, w.Opacity)
                      Assert.True(w.MenuTomei0.Checked)
                  End Sub)
