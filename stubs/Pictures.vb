@@ -27,11 +27,12 @@ Public Module Pictures
     ''' </summary>
     Public Function Satellite() As Byte()
         Dim random As New Random(Date.Now.Hour * 60 + Date.Now.Minute)
-        Using bmp As New Bitmap(136, 102), g = Graphics.FromImage(bmp), font As New Font(FontFamily.GenericSansSerif, 7)
+        Using bmp As New Bitmap(136, 102), g = Graphics.FromImage(bmp), font As New Font(FontFamily.GenericSansSerif, 7),
+              clouds As New SolidBrush(Color.FromArgb(160, Color.White))
             g.Clear(Color.MidnightBlue)
             g.FillEllipse(Brushes.DarkOliveGreen, 60, 30, 50, 40)
             For cloud = 1 To 12
-                g.FillEllipse(New SolidBrush(Color.FromArgb(160, Color.White)), random.Next(136), random.Next(102), random.Next(10, 40), random.Next(6, 20))
+                g.FillEllipse(clouds, random.Next(136), random.Next(102), random.Next(10, 40), random.Next(6, 20))
             Next
             g.DrawString(Date.Now.ToString("MM/dd HH:mm"), font, Brushes.Yellow, 2, 88)
             Return Encode(bmp, ImageFormat.Png)
