@@ -97,6 +97,9 @@ Public Class WeatherWindowTests
                      Program.Mouse(w, "MouseClick", 5, 5)
                  End Sub)
             Assert.True(p.WaitFor(Function() w.PictureBoxGMS.Image IsNot satellite AndAlso w.PictureBoxGMS.Image.Width = 136), "no refresh")
+            ' Under Mono a box may still count as loading for a moment after its picture arrived, and
+            ' a second LoadAsync would then throw.
+            Threading.Thread.Sleep(500)
             satellite = w.PictureBoxGMS.Image
             p.Ui(Sub() w.MenuRenew.PerformClick())
             Assert.True(p.WaitFor(Function() w.PictureBoxGMS.Image IsNot satellite AndAlso w.PictureBoxGMS.Image.Width = 136), "最新情報に did not refresh")
