@@ -1,6 +1,7 @@
 ''' <summary>
 ''' The jobs of the camera window (FormIkedaMonitor) and its right-click menu.
 ''' </summary>
+<Collection("Program")>
 Public Class CameraWindowTests
     Public Sub New()
         My.Settings.Reset()

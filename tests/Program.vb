@@ -4,9 +4,42 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
+''' The stand-in, started once for all the tests as its own process, as users run it (drawing in
+''' the test process beside Windows Forms can crash Mono's GDI+), with the default proxy pointed at it.
+''' </summary>
+Public Class StandInProcess
+    Implements IDisposable
+    Private ReadOnly proxy As Process
+
+    Public Sub New()
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(file, Program.Forecast)
+        proxy = Process.Start(New ProcessStartInfo("mono", """" & GetType(StandIn.Server).Assembly.Location & """ 0 """ & file & """") With {
+            .UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim listening As New Threading.Tasks.TaskCompletionSource(Of String)
+        AddHandler proxy.OutputDataReceived, Sub(sender, e) listening.TrySetResult(e.Data)
+        proxy.BeginOutputReadLine()
+        Assert.True(listening.Task.Wait(20000), "the stand-in did not start")
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://" & listening.Task.Result.Substring(listening.Task.Result.LastIndexOf(" ") + 1))
+        ' A picture still loading when a test's application ends never completes (its form is
+        ' gone) and keeps its connection to the proxy: more connections are allowed.
+        Net.ServicePointManager.DefaultConnectionLimit = 1000
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        proxy.Kill()
+    End Sub
+End Class
+
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of StandInProcess)
+End Class
+
+''' <summary>
 ''' Starts the program as its users do, through My.MyApplication, on a UI thread, and runs test
-''' code on that thread, where the default instances (FormWeather) live. Every start
-''' goes through the stand-in proxy, which serves the forecast that the tests write.
+''' code on that thread, where the default instances (FormWeather) live. Every start goes
+''' through the stand-in, which serves the forecast that the tests write.
 ''' </summary>
 Friend Class Program
     Implements IDisposable
@@ -37,7 +70,6 @@ Friend Class Program
 曇り 11 1 40
 晴れ 16 5 20
 "
-    Private Shared proxyStarted As Boolean
     Public ReadOnly Main As FormIkedaMonitor
     Private ReadOnly ended As New ManualResetEvent(False)
     ''' <summary>
@@ -48,15 +80,6 @@ Friend Class Program
     Private Shared ReadOnly starts As New System.Collections.Concurrent.BlockingCollection(Of Action)
 
     Public Sub New()
-        If Not proxyStarted Then
-            Dim file = IO.Path.GetTempFileName()
-            IO.File.WriteAllText(file, Forecast)
-            Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:" & StandIn.Server.Start(0, file))
-            ' A picture still loading when a test's application ends never completes (its form is
-            ' gone) and keeps its connection to the proxy: more connections are allowed.
-            Net.ServicePointManager.DefaultConnectionLimit = 1000
-            proxyStarted = True
-        End If
         If uiThread Is Nothing Then
             uiThread = New Thread(Sub()
                                       For Each start In starts.GetConsumingEnumerable()

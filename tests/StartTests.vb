@@ -1,6 +1,7 @@
 ''' <summary>
 ''' M1 start and M13 quit, and the pictures that the start loads.
 ''' </summary>
+<Collection("Program")>
 Public Class StartTests
     Public Sub New()
         My.Settings.Reset()

@@ -2,6 +2,7 @@
 ''' The jobs of the weather window (FormWeather), opened as the program opens it, with the forecast
 ''' of Program.Forecast served by the stand-in.
 ''' </summary>
+<Collection("Program")>
 Public Class WeatherWindowTests
     Public Sub New()
         My.Settings.Reset()
@@ -145,7 +146,7 @@ Public Class WeatherWindowTests
             Assert.True(My.Settings.WeatherTopMost)
             Assert.True(My.Settings.WeatherWeekEnd)
             w = Open(p)
-            Assert.True(p.WaitFor(Function() w.Location = New Point(70, 80)), "not at its place")
+            Assert.True(p.WaitFor(Function() w.Location = New Point(70, 80)), "not at its place: " & w.Location.ToString())
             p.Ui(Sub()
                      Assert.True(w.TopMost)
                      Assert.True(w.MenuAllwaysFront.Checked)
