@@ -27,6 +27,8 @@ End Module
 Public Module Server
     Public Const CameraUrl As String = "http://livecamera.example/camera/"
     Private forecastFile As String
+    ' Mono's GDI+ draws text on one thread at a time only: answers are made one at a time.
+    Private ReadOnly answering As New Object()
 
     ''' <summary>
     ''' Listens on 127.0.0.1 at port (0 takes a free one) and answers on background threads.
@@ -65,7 +67,9 @@ Public Module Server
             Dim contentType As String = "text/plain"
             Dim body As Byte() = Nothing
             Try
-                body = Answer(If(target.StartsWith("/"), New Uri("http://" & host & target), New Uri(target)), contentType)
+                SyncLock answering
+                    body = Answer(If(target.StartsWith("/"), New Uri("http://" & host & target), New Uri(target)), contentType)
+                End SyncLock
             Catch ex As Exception
                 Console.Error.WriteLine(requestLine & ": " & ex.Message)
             End Try
