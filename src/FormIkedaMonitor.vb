@@ -700,10 +700,10 @@ Public Class FormIkedaMonitor
     Private Sub MenuTaskTray_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuTaskTray.Click
         ' Toggles between tray and normal. Restoring repeats the steps of NotifyIcon1_DoubleClick.
         If Me.WindowState = FormWindowState.Minimized Then
+            Me.Visible = True
             Me.MenuTaskTray.Text = "ﾀｽｸﾄﾚｲに"
             Me.MenuWeather.Visible = True
 
-            Me.Visible = True
             Me.WindowState = FormWindowState.Normal
             Me.NotifyIcon1.Visible = False
             If Me.MenuWeather.Checked = True Then
