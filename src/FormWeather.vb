@@ -143,6 +143,10 @@ Public Class FormWeather
         ' dash.
         strTenki(0, 3, 8) = ""
         strTenki(1, 3, 8) = ""
+        ' The satellite URL and the date headings too, for a page that lacks them or none at all.
+        strGMS = ""
+        strHizuke(0) = ""
+        strHizuke(1) = ""
 
         'URLからHTMLを取得
         Dim URL As String
@@ -164,8 +168,14 @@ Public Class FormWeather
         'UTF-8でエンコード
         wc.Encoding = System.Text.Encoding.GetEncoding(65001)
         'HTMLを読み込む
-        strHtml = wc.DownloadString(URL)
-        wc.Dispose()
+        Try
+            strHtml = wc.DownloadString(URL)
+        Catch ex As WebException
+            ' No page (no network, a server error): every field keeps its blank or dash.
+            strHtml = ""
+        Finally
+            wc.Dispose()
+        End Try
 
         'ひまわり取得
         StartPos = 0

@@ -108,6 +108,31 @@ Public Class WeatherWindowTests
     End Sub
 
     <Fact>
+    Public Sub OpensWithoutTheForecastSiteAndRefreshesOnceItIsBack()
+        Using p As New Program()
+            Dim standIn = Net.WebRequest.DefaultWebProxy
+            Dim w As FormWeather = Nothing
+            Try
+                ' Nothing listens there: the download fails as it does with no network.
+                Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1")
+                p.Ui(Sub()
+                         p.Main.MenuWeather.PerformClick()
+                         w = FormWeather
+                         Assert.True(w.Visible)
+                         Assert.Equal({"", "", "-", "-"}, {w.Label10.Text, w.Label40.Text, w.Label13.Text, w.Label16.Text})
+                         Assert.Equal(Color.Gray, w.Label13.ForeColor)
+                         Assert.True(w.Label00.Visible)
+                         Assert.False(w.PictureBoxGMS.Visible)
+                     End Sub)
+            Finally
+                Net.WebRequest.DefaultWebProxy = standIn
+            End Try
+            p.Ui(Sub() w.MenuRenew.PerformClick())
+            Assert.True(p.WaitFor(Function() w.PictureBoxGMS.Image IsNot Nothing AndAlso w.PictureBoxGMS.Image.Width = 136), "no refresh")
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CloseAndDoubleClickClearTheCameraWindowsCheck()
         Using p As New Program()
             Dim w = Open(p)
