@@ -114,31 +114,30 @@ Public Class FormWeather
         Dim KonoIchi As Integer
         Dim StartPos As Integer
         Dim EndPos As Integer
-        Dim CurrentIdx0 As Integer
+        Dim CurrentDay As Integer
         Dim CurrentIdx As Integer
         Dim strWork As String
         Dim strHiduke As String
         Dim wc As New WebClient()
-        Dim CurrentDay As Integer
-        Dim TyousiSIZE As Integer
-        Dim TyousiICON As Integer
-        Dim TyousiJOUJU As Integer
-        Dim TyousiSU As Integer
+        Dim SundayColumn As Integer
+        Dim WeekendSlot As Integer
+        Dim SaturdayColumn As Integer
+        Dim ItemCount As Integer
 
         'データ格納データを初期化
-        For CurrentIdx0 = 0 To 1
+        For CurrentDay = 0 To 1
             For CurrentIdx = 0 To 6
                 For KonoIchi = 0 To 8
-                    strTenki(CurrentIdx0, CurrentIdx, KonoIchi) = "-"
+                    strTenki(CurrentDay, CurrentIdx, KonoIchi) = "-"
                 Next KonoIchi
             Next CurrentIdx
-        Next CurrentIdx0
-        For CurrentIdx0 = 0 To 1
+        Next CurrentDay
+        For CurrentDay = 0 To 1
             For KonoIchi = 0 To 7
-                strTenki(CurrentIdx0, 1, KonoIchi) = ""
-                strTenki(CurrentIdx0, 5, KonoIchi) = ""
+                strTenki(CurrentDay, 1, KonoIchi) = ""
+                strTenki(CurrentDay, 5, KonoIchi) = ""
             Next KonoIchi
-        Next CurrentIdx0
+        Next CurrentDay
         ' The weekend icon URLs start empty for the same reason; the other weekend fields keep the
         ' dash.
         strTenki(0, 3, 8) = ""
@@ -154,15 +153,15 @@ Public Class FormWeather
         Dim startBuffer As Integer
         Dim endBuffer As Integer
 
-        TyousiSIZE = 0
-        TyousiJOUJU = 0
-        TyousiSU = 0
+        SundayColumn = 0
+        SaturdayColumn = 0
+        ItemCount = 0
         ' Starts at -1 because each date heading increments it before use. The first heading fills
         ' index 0 (today) and the second fills index 1 (tomorrow). Hourly rows are stored under
         ' whichever heading came last.
-        CurrentIdx0 = -1
+        CurrentDay = -1
         KonoIchi = 0
-        TyousiSU = 0
+        ItemCount = 0
 
         URL = "http://www.mapion.co.jp/weather/admi/21/21404.html"
         'UTF-8でエンコード
@@ -207,7 +206,6 @@ Public Class FormWeather
 
 
         StartPos = 0
-        CurrentDay = 0
         EndPos = strHtml.IndexOf(vbLf, StartPos)
         '何行も有る文を行毎に分類して、その行を切り出して調べる
         Do While EndPos > -1
@@ -237,9 +235,9 @@ Public Class FormWeather
 
                 startBuffer = strBuffer.IndexOf("<")
                 strBuffer = strBuffer.Substring(0, startBuffer)
-                CurrentIdx0 = CurrentIdx0 + 1
-                strHizuke(CurrentIdx0) = strBuffer
-                TyousiSU = TyousiSU + 1
+                CurrentDay = CurrentDay + 1
+                strHizuke(CurrentDay) = strBuffer
+                ItemCount = ItemCount + 1
             Else
             End If
 
@@ -267,13 +265,13 @@ Public Class FormWeather
                                 strWork = strBuffer.Substring(startBuffer + "src=".Length + 1)
                                 startBuffer = strWork.IndexOf("""")
                                 strWork = strWork.Substring(0, startBuffer)
-                                strTenki(CurrentIdx0, 1, KonoIchi) = strWork
+                                strTenki(CurrentDay, 1, KonoIchi) = strWork
                                 startBuffer = strBuffer.IndexOf("alt=")
                                 If startBuffer > -1 Then
                                     strWork = strBuffer.Substring(startBuffer + "alt=".Length + 1)
                                     startBuffer = strWork.IndexOf("""")
                                     strWork = strWork.Substring(0, startBuffer)
-                                    strTenki(CurrentIdx0, 0, KonoIchi) = strWork
+                                    strTenki(CurrentDay, 0, KonoIchi) = strWork
                                     'alt名
                                 End If
                                 KonoIchi = KonoIchi + 1
@@ -281,8 +279,8 @@ Public Class FormWeather
                                 '天気データが無かった
                                 startBuffer = strBuffer.IndexOf("-")
                                 If startBuffer > -1 Then
-                                    strTenki(CurrentIdx0, 0, KonoIchi) = "-"
-                                    strTenki(CurrentIdx0, 1, KonoIchi) = ""
+                                    strTenki(CurrentDay, 0, KonoIchi) = "-"
+                                    strTenki(CurrentDay, 1, KonoIchi) = ""
                                     KonoIchi = KonoIchi + 1
                                 End If
                             End If
@@ -291,7 +289,7 @@ Public Class FormWeather
                     Else
                     End If
                 Loop
-                TyousiSU = TyousiSU + 1
+                ItemCount = ItemCount + 1
             End If
 
             '気温情報の切り出し
@@ -309,14 +307,14 @@ Public Class FormWeather
                         startBuffer = strBuffer.IndexOf("</td>")
                         If startBuffer > -1 Then
                             strBuffer = strBuffer.Substring(0, startBuffer)
-                            strTenki(CurrentIdx0, 2, KonoIchi) = strBuffer
+                            strTenki(CurrentDay, 2, KonoIchi) = strBuffer
                             KonoIchi = KonoIchi + 1
                         Else
                         End If
                     Else
                     End If
                 Loop
-                TyousiSU = TyousiSU + 1
+                ItemCount = ItemCount + 1
             End If
 
             '降水量情報の切り出し
@@ -336,14 +334,14 @@ Public Class FormWeather
                             strBuffer = strBuffer.Substring(0, startBuffer)
                             ' ミリ becomes mm because RainSub colours the cell only when it finds a
                             ' number before mm.
-                            strTenki(CurrentIdx0, 3, KonoIchi) = strBuffer.Replace("ミリ", "mm")
+                            strTenki(CurrentDay, 3, KonoIchi) = strBuffer.Replace("ミリ", "mm")
                             KonoIchi = KonoIchi + 1
                         Else
                         End If
                     Else
                     End If
                 Loop
-                TyousiSU = TyousiSU + 1
+                ItemCount = ItemCount + 1
             End If
 
             '風速情報の切り出し
@@ -367,14 +365,14 @@ Public Class FormWeather
                                 strWork = strBuffer.Substring(startBuffer + "src=".Length + 1)
                                 startBuffer = strWork.IndexOf("""")
                                 strWork = strWork.Substring(0, startBuffer)
-                                strTenki(CurrentIdx0, 5, KonoIchi) = strWork
+                                strTenki(CurrentDay, 5, KonoIchi) = strWork
                                 startBuffer = strBuffer.IndexOf("alt=")
                                 If startBuffer > -1 Then
                                     '風向
                                     strWork = strBuffer.Substring(startBuffer + "alt=".Length + 1)
                                     startBuffer = strWork.IndexOf("""")
                                     strWork = strWork.Substring(0, startBuffer)
-                                    strTenki(CurrentIdx0, 4, KonoIchi) = strWork
+                                    strTenki(CurrentDay, 4, KonoIchi) = strWork
                                 End If
                                 '風速
                                 startBuffer = strBuffer.IndexOf("<br")
@@ -386,7 +384,7 @@ Public Class FormWeather
                                         ' メートル becomes m because WindSpeedSub parses the text
                                         ' before the first m. Example: a cell ending in <br
                                         ' />3メートル yields 3m.
-                                        strTenki(CurrentIdx0, 6, KonoIchi) = strWork.Replace("メートル", "m")
+                                        strTenki(CurrentDay, 6, KonoIchi) = strWork.Replace("メートル", "m")
                                     Else
                                     End If
                                 End If
@@ -395,9 +393,9 @@ Public Class FormWeather
                                 '風データが無かった
                                 startBuffer = strBuffer.IndexOf("-")
                                 If startBuffer > -1 Then
-                                    strTenki(CurrentIdx0, 4, KonoIchi) = "-"
-                                    strTenki(CurrentIdx0, 5, KonoIchi) = ""
-                                    strTenki(CurrentIdx0, 6, KonoIchi) = "-"
+                                    strTenki(CurrentDay, 4, KonoIchi) = "-"
+                                    strTenki(CurrentDay, 5, KonoIchi) = ""
+                                    strTenki(CurrentDay, 6, KonoIchi) = "-"
                                     KonoIchi = KonoIchi + 1
                                 End If
                             End If
@@ -408,13 +406,13 @@ Public Class FormWeather
                 Loop
                 ' The wind row counts twice so that each day totals six toward the stop value
                 ' below.
-                TyousiSU = TyousiSU + 2
+                ItemCount = ItemCount + 2
             End If
 
             ' Each day adds 6 to the count: one date heading, one weather row, one temperature
             ' row, one rainfall row and two for the wind row. So 12 means both days are complete,
             ' and the rest of the page is not scanned for the hourly table.
-            If TyousiSU = 12 Then Exit Do  '決められた行数に達した
+            If ItemCount = 12 Then Exit Do  '決められた行数に達した
             '次行に行く前処理
             StartPos = EndPos + 1
             EndPos = strHtml.IndexOf(vbLf, StartPos)
@@ -423,9 +421,8 @@ Public Class FormWeather
         ' With the weekend view off, slot 8 keeps the dashes and empty URLs set at the top, and
         ' DrawTenki returns before showing them.
         if WeekEnd=False Then Exit sub
-        TyousiSU = 0
+        ItemCount = 0
         StartPos = 0
-        CurrentDay = 0
         EndPos = strHtml.IndexOf(vbLf, StartPos)
         '土日取り出し
         Do While EndPos > -1
@@ -444,10 +441,10 @@ Public Class FormWeather
                     '一行毎に「日付」を探す
                     startBuffer = strBuffer.IndexOf("日付</th>")
                     If startBuffer > -1 Then
-                        TyousiICON = -1
-                        TyousiSIZE = -1
-                        TyousiJOUJU = -1
-                        TyousiSU = -1
+                        WeekendSlot = -1
+                        SundayColumn = -1
+                        SaturdayColumn = -1
+                        ItemCount = -1
                         Do While EndPos > -1
                             strBuffer = strHtml.Substring(StartPos, EndPos - StartPos)
                             StartPos = EndPos + 1 '次の開始点へ
@@ -461,37 +458,36 @@ Public Class FormWeather
                                 StartPos = EndPos + 1 '次の開始点へ
                                 EndPos = strHtml.IndexOf(vbLf, StartPos) '次の改行マークの位置を調べる
                                 ' The day marker is the full-width bracket plus the next two
-                                ' characters, for example （土）. TyousiSU is the zero-based column
+                                ' characters, for example （土）. ItemCount is the zero-based column
                                 ' number and is counted only on date lines.
                                 startBuffer = strBuffer.IndexOf("（") '日付行の確認
                                 If startBuffer > -1 Then
-                                    TyousiSU = TyousiSU + 1
+                                    ItemCount = ItemCount + 1
                                     strWork = strBuffer.Substring(startBuffer, 3) '月日(曜日)
-                                    ' TyousiJOUJU records Saturday's column and TyousiSIZE
-                                    ' Sunday's. Each stays -1 when that day is absent, which never
-                                    ' matches a column number because counting starts at 0. Slot 0
-                                    ' takes whichever weekend day appears first, and slot 1 the
-                                    ' next.
+                                    ' Each day's column stays -1 when that day is absent, which
+                                    ' never matches a column number because counting starts at 0.
+                                    ' Slot 0 takes whichever weekend day appears first, and slot 1
+                                    ' the next.
                                     If strWork = "（土）" Then
                                         '土曜日の切り出し
-                                        TyousiICON = TyousiICON + 1
-                                        strTenki(TyousiICON, 0, 8) = strHiduke
-                                        strTenki(TyousiICON, 1, 8) = strWork
-                                        TyousiJOUJU = TyousiSU
+                                        WeekendSlot = WeekendSlot + 1
+                                        strTenki(WeekendSlot, 0, 8) = strHiduke
+                                        strTenki(WeekendSlot, 1, 8) = strWork
+                                        SaturdayColumn = ItemCount
                                     End If
                                     If strWork = "（日）" Then
                                         '日曜日の切り出し
-                                        TyousiICON = TyousiICON + 1
-                                        strTenki(TyousiICON, 0, 8) = strHiduke
-                                        strTenki(TyousiICON, 1, 8) = strWork
-                                        TyousiSIZE = TyousiSU
+                                        WeekendSlot = WeekendSlot + 1
+                                        strTenki(WeekendSlot, 0, 8) = strHiduke
+                                        strTenki(WeekendSlot, 1, 8) = strWork
+                                        SundayColumn = ItemCount
                                     End If
                                 Else
                                 End If
                             Else
                                 startBuffer = strBuffer.IndexOf("</tr>") '一行終了の確認
                                 If startBuffer > -1 Then
-                                    TyousiSU = TyousiSU + 1
+                                    ItemCount = ItemCount + 1
                                     Exit Do
                                 End If
                             End If
@@ -515,38 +511,38 @@ Public Class FormWeather
             '一行毎に「天気」を探す
             startBuffer = strBuffer.IndexOf("天気</th>")
             If startBuffer > -1 Then
-                TyousiICON = -1
-                TyousiSU = -1
+                WeekendSlot = -1
+                ItemCount = -1
                 Do While EndPos > -1
                     strBuffer = strHtml.Substring(StartPos, EndPos - StartPos)
                     StartPos = EndPos + 1 '次の開始点へ
                     EndPos = strHtml.IndexOf(vbLf, StartPos) '次の改行マークの位置を調べる
                     startBuffer = strBuffer.IndexOf("src=") '天気行の確認
                     If startBuffer > -1 Then
-                        TyousiSU = TyousiSU + 1
-                        ' Columns are re-counted from 0 in each row and TyousiICON from -1. Values
+                        ItemCount = ItemCount + 1
+                        ' Columns are re-counted from 0 in each row and WeekendSlot from -1. Values
                         ' therefore land in the same slots as the dates because both are taken in
                         ' column order.
-                        If TyousiSIZE = TyousiSU Or TyousiJOUJU = TyousiSU Then
+                        If SundayColumn = ItemCount Or SaturdayColumn = ItemCount Then
                             '他の行も取得可能
                             strWork = strBuffer.Substring(startBuffer + "src=".Length + 1)
                             startBuffer = strWork.IndexOf("""")
                             strWork = strWork.Substring(0, startBuffer)
-                            TyousiICON = TyousiICON + 1
-                            strTenki(TyousiICON, 3, 8) = strWork
+                            WeekendSlot = WeekendSlot + 1
+                            strTenki(WeekendSlot, 3, 8) = strWork
                             startBuffer = strBuffer.IndexOf("alt=", endBuffer)
                             If startBuffer > -1 Then
                                 '天気名称
                                 strWork = strBuffer.Substring(startBuffer + "alt=".Length + 1)
                                 startBuffer = strWork.IndexOf("""")
                                 strWork = strWork.Substring(0, startBuffer)
-                                strTenki(TyousiICON, 2, 8) = strWork
+                                strTenki(WeekendSlot, 2, 8) = strWork
                             End If
                         End If
                     Else
                         startBuffer = strBuffer.IndexOf("</tr>") '一行終了の確認
                         If startBuffer > -1 Then
-                            TyousiSU = TyousiSU + 1
+                            ItemCount = ItemCount + 1
                             Exit Do
                         End If
                     End If
@@ -564,35 +560,35 @@ Public Class FormWeather
             '一行毎に「気温」を探す
             startBuffer = strBuffer.IndexOf("気温</th>")
             If startBuffer > -1 Then
-                TyousiICON = -1
-                TyousiSU = -1
+                WeekendSlot = -1
+                ItemCount = -1
                 Do While EndPos > -1
                     strBuffer = strHtml.Substring(StartPos, EndPos - StartPos)
                     StartPos = EndPos + 1 '次の開始点へ
                     EndPos = strHtml.IndexOf(vbLf, StartPos) '次の改行マークの位置を調べる
                     startBuffer = strBuffer.IndexOf("max") '最高気温行の確認
                     If startBuffer > -1 Then
-                        TyousiSU = TyousiSU + 1
-                        If TyousiSIZE = TyousiSU Or TyousiJOUJU = TyousiSU Then
+                        ItemCount = ItemCount + 1
+                        If SundayColumn = ItemCount Or SaturdayColumn = ItemCount Then
                             '他の行も取得可能
                             strWork = strBuffer.Substring(startBuffer + 5)
                             startBuffer = strWork.IndexOf("<")
                             strWork = strWork.Substring(0, startBuffer)
-                            TyousiICON = TyousiICON + 1
-                            strTenki(TyousiICON, 4, 8) = strWork
+                            WeekendSlot = WeekendSlot + 1
+                            strTenki(WeekendSlot, 4, 8) = strWork
                             startBuffer = strBuffer.IndexOf("min", endBuffer)
                             If startBuffer > -1 Then
                                 '最低気温
                                 strWork = strBuffer.Substring(startBuffer + 5)
                                 startBuffer = strWork.IndexOf("<")
                                 strWork = strWork.Substring(0, startBuffer)
-                                strTenki(TyousiICON, 5, 8) = strWork
+                                strTenki(WeekendSlot, 5, 8) = strWork
                             End If
                         End If
                     Else
                         startBuffer = strBuffer.IndexOf("</tr>") '一行終了の確認
                         If startBuffer > -1 Then
-                            TyousiSU = TyousiSU + 1
+                            ItemCount = ItemCount + 1
                             Exit Do
                         End If
                     End If
@@ -610,8 +606,8 @@ Public Class FormWeather
             '一行毎に「降水確率」を探す
             startBuffer = strBuffer.IndexOf("降水確率</th>")
             If startBuffer > -1 Then
-                TyousiICON = -1
-                TyousiSU = -1
+                WeekendSlot = -1
+                ItemCount = -1
                 Do While EndPos > -1
                     strBuffer = strHtml.Substring(StartPos, EndPos - StartPos)
                     StartPos = EndPos + 1 '次の開始点へ
@@ -623,16 +619,16 @@ Public Class FormWeather
                         strBuffer = strHtml.Substring(StartPos, EndPos - StartPos)
                         StartPos = EndPos + 1 '次の開始点へ
                         EndPos = strHtml.IndexOf(vbLf, StartPos) '次の改行マークの位置を調べる
-                        TyousiSU = TyousiSU + 1
-                        If TyousiSIZE = TyousiSU Or TyousiJOUJU = TyousiSU Then
+                        ItemCount = ItemCount + 1
+                        If SundayColumn = ItemCount Or SaturdayColumn = ItemCount Then
                             '他の行も取得可能
-                            TyousiICON = TyousiICON + 1
-                            strTenki(TyousiICON, 6, 8) = strBuffer.Trim
+                            WeekendSlot = WeekendSlot + 1
+                            strTenki(WeekendSlot, 6, 8) = strBuffer.Trim
                         End If
                     Else
                         startBuffer = strBuffer.IndexOf("</tr>") '一行終了の確認
                         If startBuffer > -1 Then
-                            TyousiSU = TyousiSU + 1
+                            ItemCount = ItemCount + 1
                             Exit Do
                         End If
                     End If
