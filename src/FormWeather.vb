@@ -151,7 +151,6 @@ Public Class FormWeather
         Dim URL As String
         Dim strBuffer As String
         Dim startBuffer As Integer
-        Dim endBuffer As Integer
 
         SundayColumn = 0
         SaturdayColumn = 0
@@ -530,7 +529,7 @@ Public Class FormWeather
                             strWork = strWork.Substring(0, startBuffer)
                             WeekendSlot = WeekendSlot + 1
                             strTenki(WeekendSlot, 3, 8) = strWork
-                            startBuffer = strBuffer.IndexOf("alt=", endBuffer)
+                            startBuffer = strBuffer.IndexOf("alt=")
                             If startBuffer > -1 Then
                                 '天気名称
                                 strWork = strBuffer.Substring(startBuffer + "alt=".Length + 1)
@@ -576,7 +575,7 @@ Public Class FormWeather
                             strWork = strWork.Substring(0, startBuffer)
                             WeekendSlot = WeekendSlot + 1
                             strTenki(WeekendSlot, 4, 8) = strWork
-                            startBuffer = strBuffer.IndexOf("min", endBuffer)
+                            startBuffer = strBuffer.IndexOf("min")
                             If startBuffer > -1 Then
                                 '最低気温
                                 strWork = strBuffer.Substring(startBuffer + 5)
