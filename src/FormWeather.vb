@@ -164,7 +164,7 @@ Public Class FormWeather
 
         URL = "http://www.mapion.co.jp/weather/admi/21/21404.html"
         'UTF-8でエンコード
-        wc.Encoding = System.Text.Encoding.GetEncoding(65001)
+        wc.Encoding = Encoding.UTF8
         'HTMLを読み込む
         Try
             strHtml = wc.DownloadString(URL)
