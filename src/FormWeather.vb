@@ -294,7 +294,7 @@ Public Class FormWeather
             '気温情報の切り出し
             startBuffer = strBuffer.IndexOf("<th>気温</th>")
             If startBuffer > -1 Then
-                strBuffer = strBuffer.Substring(startBuffer + "<th>天気</th>".Length)
+                strBuffer = strBuffer.Substring(startBuffer + "<th>気温</th>".Length)
                 KonoIchi = 0
                 Do While KonoIchi < 8
                     StartPos = EndPos + 1
