@@ -291,9 +291,8 @@ Public Class FormIkedaMonitor
     Private Sub LDPictureBox_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxLD.MouseClick
         ' A click that ends a drag has MouseStatus 2 and is ignored.
         If Me.MouseStatus < 2 Then
-            ' CInt gives 0 for False and -1 for True. So 0 means MouseMode False, which refreshes
-            ' this camera; True minimizes to the tray.
-            If CInt(Me.MouseMode) = 0 Then
+            ' MouseMode False refreshes this camera; True minimizes to the tray.
+            If Me.MouseMode = False Then
                 GetImage(1)
 
             Else
@@ -307,7 +306,7 @@ Public Class FormIkedaMonitor
     ''' </summary>
     Private Sub TOPictureBox_MouseClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureBoxTO.MouseClick
         If Me.MouseStatus < 2 Then
-            If CInt(Me.MouseMode) = 0 Then
+            If Me.MouseMode = False Then
                 GetImage(0)
 
             Else
