@@ -192,7 +192,6 @@ Public Class FormIkedaMonitor
             Me.PictureBoxTO.Width = picsizex
             Me.PictureBoxTO.Height = picsizey
             Me.PictureBoxTO.Location = New System.Drawing.Point(0, 0)
-            Me.PictureBoxTO.Height = picsizey
             Me.PictureBoxTO.Visible = True
         ElseIf Me.CamSW = 2 Then
             Me.Width = picsizex
