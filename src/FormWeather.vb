@@ -84,7 +84,7 @@ Public Class FormWeather
         '天気データをウィンドウに描く
         DrawTenki()
         'イベントハンドラ設定
-        EventHanlerSet()
+        EventHandlerSet()
         '最前面表示の状態復旧
         WinTopMost = My.Settings.WeatherTopMost
         FrontViewSet()
@@ -982,7 +982,7 @@ Public Class FormWeather
     End Sub
 
     '閉じる
-    Private Sub MenuIClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuClose.Click
+    Private Sub MenuClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles MenuClose.Click
         '表示状態記録
         FormIkedaMonitor.WeatherStatus = False
         ' This class sets WeatherStatus to False only here and in the double-click handler.
@@ -1032,7 +1032,7 @@ Public Class FormWeather
     End Sub
 
     'イベントハンドラー設定
-    Private Sub EventHanlerSet()
+    Private Sub EventHandlerSet()
 
         ' Every control in the window, plus the form itself, gets the same four handlers so the
         ' borderless window can be dragged, clicked and double-clicked anywhere. A control added
