@@ -160,7 +160,6 @@ Public Class FormWeather
         ' whichever heading came last.
         CurrentDay = -1
         KonoIchi = 0
-        ItemCount = 0
 
         URL = "http://www.mapion.co.jp/weather/admi/21/21404.html"
         'UTF-8でエンコード
